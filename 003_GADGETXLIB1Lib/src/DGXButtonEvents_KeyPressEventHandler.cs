@@ -1,0 +1,12 @@
+namespace GADGETXLIB1Lib
+{
+    using System.Runtime.CompilerServices;
+    using System.Runtime.InteropServices;
+
+    /// <summary>
+    /// KeyAscii is passed by reference, so a handler can replace the character the control
+    /// receives.
+    /// </summary>
+    [TypeLibType((short) 16), ComVisible(false)]
+    public delegate void _DGXButtonEvents_KeyPressEventHandler(ref short KeyAscii);
+}

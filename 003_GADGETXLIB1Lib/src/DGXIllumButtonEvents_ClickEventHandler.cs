@@ -1,0 +1,11 @@
+namespace GADGETXLIB1Lib
+{
+    using System.Runtime.CompilerServices;
+    using System.Runtime.InteropServices;
+
+    /// <summary>
+    /// Handler for the illuminated button's Click event, which carries no arguments.
+    /// </summary>
+    [TypeLibType((short) 16), ComVisible(false)]
+    public delegate void _DGXIllumButtonEvents_ClickEventHandler();
+}

@@ -1,0 +1,12 @@
+namespace GADGETXLIB1Lib
+{
+    using System.Runtime.CompilerServices;
+    using System.Runtime.InteropServices;
+
+    /// <summary>
+    /// KeyAscii is passed by reference, so a handler can replace the character the control
+    /// receives.
+    /// </summary>
+    [ComVisible(false), TypeLibType((short) 16)]
+    public delegate void _DGXIllumButtonEvents_KeyPressEventHandler(ref short KeyAscii);
+}

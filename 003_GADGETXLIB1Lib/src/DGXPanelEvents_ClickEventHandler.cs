@@ -1,0 +1,11 @@
+namespace GADGETXLIB1Lib
+{
+    using System.Runtime.CompilerServices;
+    using System.Runtime.InteropServices;
+
+    /// <summary>
+    /// Handler for the panel's Click event, which carries no arguments.
+    /// </summary>
+    [ComVisible(false), TypeLibType((short) 16)]
+    public delegate void _DGXPanelEvents_ClickEventHandler();
+}
