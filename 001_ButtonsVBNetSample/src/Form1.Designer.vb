@@ -129,7 +129,7 @@ Partial Class Form1
         Me.AxGXButton1.Enabled = True
         Me.AxGXButton1.Location = New System.Drawing.Point(8, 16)
         Me.AxGXButton1.Name = "AxGXButton1"
-        Me.AxGXButton1.OcxState = CType(resources.GetObject("AxGXButton1.OcxState"), System.Windows.Forms.AxHost.State)
+        Me.AxGXButton1.OcxState = resources.GetObject("AxGXButton1.OcxState")
         Me.AxGXButton1.Size = New System.Drawing.Size(120, 140)
         Me.AxGXButton1.TabIndex = 12
         '

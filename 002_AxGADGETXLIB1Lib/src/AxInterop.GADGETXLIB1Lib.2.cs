@@ -671,6 +671,13 @@ public class _DGXIllumButtonEvents_KeyDownEvent {
         this.shift = shift;
     }
 }
+public delegate void _DGXIllumButtonEvents_OnChangeEventHandler(object sender, _DGXIllumButtonEvents_OnChangeEvent e);
+public delegate void _DGXIllumButtonEvents_MouseUpEventHandler(object sender, _DGXIllumButtonEvents_MouseUpEvent e);
+public delegate void _DGXIllumButtonEvents_MouseMoveEventHandler(object sender, _DGXIllumButtonEvents_MouseMoveEvent e);
+public delegate void _DGXIllumButtonEvents_MouseDownEventHandler(object sender, _DGXIllumButtonEvents_MouseDownEvent e);
+public delegate void _DGXIllumButtonEvents_KeyUpEventHandler(object sender, _DGXIllumButtonEvents_KeyUpEvent e);
+public delegate void _DGXIllumButtonEvents_KeyPressEventHandler(object sender, _DGXIllumButtonEvents_KeyPressEvent e);
+public delegate void _DGXIllumButtonEvents_KeyDownEventHandler(object sender, _DGXIllumButtonEvents_KeyDownEvent e);
 /// <summary>
 /// Receives the control's events over the connection point and forwards each one to the wrapper. It
 /// wraps the arguments in an event object first, so handlers see one object per event.

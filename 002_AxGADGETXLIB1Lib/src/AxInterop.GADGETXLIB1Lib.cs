@@ -428,68 +428,68 @@ namespace AxGADGETXLIB1Lib {
             add {
                 // Delegate.Combine accepts a null field, so the first subscriber works; adding the
                 // same handler twice makes it run twice.
-                this.MouseUpEventEvent = ((GADGETXLIB1Lib._DGXLightEvents_MouseUpEventHandler)(System.Delegate.Combine(this.MouseUpEventEvent, value)));
+                this.MouseUpEventEvent = ((_DGXLightEvents_MouseUpEventHandler)(System.Delegate.Combine(this.MouseUpEventEvent, value)));
             }
             [System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
             remove {
                 // Delegate.Remove drops the last matching occurrence, and removing a handler that
                 // was never added leaves the list unchanged.
-                this.MouseUpEventEvent = ((GADGETXLIB1Lib._DGXLightEvents_MouseUpEventHandler)(System.Delegate.Remove(this.MouseUpEventEvent, value)));
+                this.MouseUpEventEvent = ((_DGXLightEvents_MouseUpEventHandler)(System.Delegate.Remove(this.MouseUpEventEvent, value)));
             }
         }
         
         public event _DGXLightEvents_MouseMoveEventHandler MouseMoveEvent {
             [System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
             add {
-                this.MouseMoveEventEvent = ((GADGETXLIB1Lib._DGXLightEvents_MouseMoveEventHandler)(System.Delegate.Combine(this.MouseMoveEventEvent, value)));
+                this.MouseMoveEventEvent = ((_DGXLightEvents_MouseMoveEventHandler)(System.Delegate.Combine(this.MouseMoveEventEvent, value)));
             }
             [System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
             remove {
-                this.MouseMoveEventEvent = ((GADGETXLIB1Lib._DGXLightEvents_MouseMoveEventHandler)(System.Delegate.Remove(this.MouseMoveEventEvent, value)));
+                this.MouseMoveEventEvent = ((_DGXLightEvents_MouseMoveEventHandler)(System.Delegate.Remove(this.MouseMoveEventEvent, value)));
             }
         }
         
         public event _DGXLightEvents_MouseDownEventHandler MouseDownEvent {
             [System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
             add {
-                this.MouseDownEventEvent = ((GADGETXLIB1Lib._DGXLightEvents_MouseDownEventHandler)(System.Delegate.Combine(this.MouseDownEventEvent, value)));
+                this.MouseDownEventEvent = ((_DGXLightEvents_MouseDownEventHandler)(System.Delegate.Combine(this.MouseDownEventEvent, value)));
             }
             [System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
             remove {
-                this.MouseDownEventEvent = ((GADGETXLIB1Lib._DGXLightEvents_MouseDownEventHandler)(System.Delegate.Remove(this.MouseDownEventEvent, value)));
+                this.MouseDownEventEvent = ((_DGXLightEvents_MouseDownEventHandler)(System.Delegate.Remove(this.MouseDownEventEvent, value)));
             }
         }
         
         public event _DGXLightEvents_KeyUpEventHandler KeyUpEvent {
             [System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
             add {
-                this.KeyUpEventEvent = ((GADGETXLIB1Lib._DGXLightEvents_KeyUpEventHandler)(System.Delegate.Combine(this.KeyUpEventEvent, value)));
+                this.KeyUpEventEvent = ((_DGXLightEvents_KeyUpEventHandler)(System.Delegate.Combine(this.KeyUpEventEvent, value)));
             }
             [System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
             remove {
-                this.KeyUpEventEvent = ((GADGETXLIB1Lib._DGXLightEvents_KeyUpEventHandler)(System.Delegate.Remove(this.KeyUpEventEvent, value)));
+                this.KeyUpEventEvent = ((_DGXLightEvents_KeyUpEventHandler)(System.Delegate.Remove(this.KeyUpEventEvent, value)));
             }
         }
         
         public event _DGXLightEvents_KeyPressEventHandler KeyPressEvent {
             [System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
             add {
-                this.KeyPressEventEvent = ((GADGETXLIB1Lib._DGXLightEvents_KeyPressEventHandler)(System.Delegate.Combine(this.KeyPressEventEvent, value)));
+                this.KeyPressEventEvent = ((_DGXLightEvents_KeyPressEventHandler)(System.Delegate.Combine(this.KeyPressEventEvent, value)));
             }
             [System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
             remove {
-                this.KeyPressEventEvent = ((GADGETXLIB1Lib._DGXLightEvents_KeyPressEventHandler)(System.Delegate.Remove(this.KeyPressEventEvent, value)));
+                this.KeyPressEventEvent = ((_DGXLightEvents_KeyPressEventHandler)(System.Delegate.Remove(this.KeyPressEventEvent, value)));
             }
         }
         
         public event _DGXLightEvents_KeyDownEventHandler KeyDownEvent {
             [System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
             add {
-                this.KeyDownEventEvent = ((GADGETXLIB1Lib._DGXLightEvents_KeyDownEventHandler)(System.Delegate.Combine(this.KeyDownEventEvent, value)));
+                this.KeyDownEventEvent = ((_DGXLightEvents_KeyDownEventHandler)(System.Delegate.Combine(this.KeyDownEventEvent, value)));
             }
             [System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
             remove {
-                this.KeyDownEventEvent = ((GADGETXLIB1Lib._DGXLightEvents_KeyDownEventHandler)(System.Delegate.Remove(this.KeyDownEventEvent, value)));
+                this.KeyDownEventEvent = ((_DGXLightEvents_KeyDownEventHandler)(System.Delegate.Remove(this.KeyDownEventEvent, value)));
             }
         }
         
@@ -715,6 +715,18 @@ namespace AxGADGETXLIB1Lib {
             this.shift = shift;
         }
     }
+    
+    public delegate void _DGXLightEvents_MouseUpEventHandler(object sender, _DGXLightEvents_MouseUpEvent e);
+    
+    public delegate void _DGXLightEvents_MouseMoveEventHandler(object sender, _DGXLightEvents_MouseMoveEvent e);
+    
+    public delegate void _DGXLightEvents_MouseDownEventHandler(object sender, _DGXLightEvents_MouseDownEvent e);
+    
+    public delegate void _DGXLightEvents_KeyUpEventHandler(object sender, _DGXLightEvents_KeyUpEvent e);
+    
+    public delegate void _DGXLightEvents_KeyPressEventHandler(object sender, _DGXLightEvents_KeyPressEvent e);
+    
+    public delegate void _DGXLightEvents_KeyDownEventHandler(object sender, _DGXLightEvents_KeyDownEvent e);
     
     /// <summary>
     ///Event multicaster for GXLight.

@@ -6,6 +6,6 @@ namespace GADGETXLIB1Lib
     /// <summary>
     /// Handler for the button's Click event, which carries no arguments.
     /// </summary>
-    [TypeLibType((short) 16), ComVisible(false)]
+    [ComVisible(false)]
     public delegate void _DGXButtonEvents_ClickEventHandler();
 }

@@ -7,6 +7,6 @@ namespace GADGETXLIB1Lib
     /// KeyAscii is passed by reference, so a handler can replace the character the control
     /// receives.
     /// </summary>
-    [TypeLibType((short) 16), ComVisible(false)]
+    [ComVisible(false)]
     public delegate void _DGXButtonEvents_KeyPressEventHandler(ref short KeyAscii);
 }

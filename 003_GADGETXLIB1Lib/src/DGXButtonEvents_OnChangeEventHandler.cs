@@ -6,6 +6,6 @@ namespace GADGETXLIB1Lib
     /// <summary>
     /// Each state value is paired with a flag that tells whether that value changed in this event.
     /// </summary>
-    [ComVisible(false), TypeLibType((short) 16)]
+    [ComVisible(false)]
     public delegate void _DGXButtonEvents_OnChangeEventHandler(bool Value, bool ValueChanged, bool ButtonDown, bool ButtonDownChanged);
 }

@@ -6,6 +6,6 @@ namespace GADGETXLIB1Lib
     /// <summary>
     /// KeyCode is passed by reference, so a handler can change the key code the control sees.
     /// </summary>
-    [TypeLibType((short) 16), ComVisible(false)]
+    [ComVisible(false)]
     public delegate void _DGXIllumButtonEvents_KeyDownEventHandler(ref short KeyCode, short Shift);
 }

@@ -7,6 +7,6 @@ namespace GADGETXLIB1Lib
     /// The x and y values are marked as OLE pixel positions, and Button and Shift arrive as 16-bit
     /// values.
     /// </summary>
-    [ComVisible(false), TypeLibType((short) 16)]
+    [ComVisible(false)]
     public delegate void _DGXIllumButtonEvents_MouseDownEventHandler(short Button, short Shift, [ComAliasName("stdole.OLE_XPOS_PIXELS")] int x, [ComAliasName("stdole.OLE_YPOS_PIXELS")] int y);
 }

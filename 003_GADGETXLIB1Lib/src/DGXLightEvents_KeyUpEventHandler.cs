@@ -6,6 +6,6 @@ namespace GADGETXLIB1Lib
     /// <summary>
     /// KeyCode is passed by reference, so a handler can change the key code the control sees.
     /// </summary>
-    [ComVisible(false), TypeLibType((short) 16)]
+    [ComVisible(false)]
     public delegate void _DGXLightEvents_KeyUpEventHandler(ref short KeyCode, short Shift);
 }

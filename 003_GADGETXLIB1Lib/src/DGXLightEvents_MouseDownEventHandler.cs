@@ -7,6 +7,6 @@ namespace GADGETXLIB1Lib
     /// The x and y values are marked as OLE pixel positions, and Button and Shift arrive as 16-bit
     /// values.
     /// </summary>
-    [TypeLibType((short) 16), ComVisible(false)]
+    [ComVisible(false)]
     public delegate void _DGXLightEvents_MouseDownEventHandler(short Button, short Shift, [ComAliasName("stdole.OLE_XPOS_PIXELS")] int x, [ComAliasName("stdole.OLE_YPOS_PIXELS")] int y);
 }

@@ -6,6 +6,6 @@ namespace GADGETXLIB1Lib
     /// <summary>
     /// Handler for the panel's Click event, which carries no arguments.
     /// </summary>
-    [ComVisible(false), TypeLibType((short) 16)]
+    [ComVisible(false)]
     public delegate void _DGXPanelEvents_ClickEventHandler();
 }

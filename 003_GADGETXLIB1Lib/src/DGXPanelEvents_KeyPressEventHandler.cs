@@ -7,6 +7,6 @@ namespace GADGETXLIB1Lib
     /// KeyAscii is passed by reference, so a handler can replace the character the control
     /// receives.
     /// </summary>
-    [ComVisible(false), TypeLibType((short) 16)]
+    [ComVisible(false)]
     public delegate void _DGXPanelEvents_KeyPressEventHandler(ref short KeyAscii);
 }

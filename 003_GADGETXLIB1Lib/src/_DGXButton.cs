@@ -17,5 +17,11 @@ namespace GADGETXLIB1Lib
         void SetToDefaultSize();
         [MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall), DispId(-552)]
         void AboutBox();
+        [DispId(13)]
+        bool Value { get; set; }
+        [DispId(2)]
+        bool ButtonDown { get; set; }
+        [DispId(14)]
+        enumButtonAction ButtonAction { get; set; }
     }
 }

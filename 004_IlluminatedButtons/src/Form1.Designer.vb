@@ -118,7 +118,7 @@ Partial Class Form1
         '
         'cmbButtonAction
         '
-        Me.cmbButtonAction.Items.AddRange(New Object() {"0 - Momentary", "1 - Toggle", "2 - Set", "3 - Reset", "4 - Reverse Latching", "5 - Latching", "6 - Reverse Latching"})
+        Me.cmbButtonAction.Items.AddRange(New Object() {"0 - Momentary", "1 - Toggle", "2 - Set", "3 - Reset", "4 - Reverse Momentary", "5 - Latching", "6 - Reverse Latching"})
         Me.cmbButtonAction.Location = New System.Drawing.Point(336, 112)
         Me.cmbButtonAction.Name = "cmbButtonAction"
         Me.cmbButtonAction.Size = New System.Drawing.Size(121, 21)
@@ -217,7 +217,7 @@ Partial Class Form1
         Me.AxGXIllumButton1.Enabled = True
         Me.AxGXIllumButton1.Location = New System.Drawing.Point(24, 16)
         Me.AxGXIllumButton1.Name = "AxGXIllumButton1"
-        Me.AxGXIllumButton1.OcxState = CType(resources.GetObject("AxGXIllumButton1.OcxState"), System.Windows.Forms.AxHost.State)
+        Me.AxGXIllumButton1.OcxState = resources.GetObject("AxGXIllumButton1.OcxState")
         Me.AxGXIllumButton1.Size = New System.Drawing.Size(120, 140)
         Me.AxGXIllumButton1.TabIndex = 24
         '
@@ -226,7 +226,7 @@ Partial Class Form1
         Me.AxGXIllumButton2.Enabled = True
         Me.AxGXIllumButton2.Location = New System.Drawing.Point(24, 184)
         Me.AxGXIllumButton2.Name = "AxGXIllumButton2"
-        Me.AxGXIllumButton2.OcxState = CType(resources.GetObject("AxGXIllumButton2.OcxState"), System.Windows.Forms.AxHost.State)
+        Me.AxGXIllumButton2.OcxState = resources.GetObject("AxGXIllumButton2.OcxState")
         Me.AxGXIllumButton2.Size = New System.Drawing.Size(120, 140)
         Me.AxGXIllumButton2.TabIndex = 25
         '
