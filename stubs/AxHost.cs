@@ -11,7 +11,6 @@ namespace System.Windows.Forms
     {
         private readonly Guid clsid;
         private object ocx;
-        private bool initializing;
         private AboutBoxDelegate aboutBoxDelegate;
 
         protected AxHost(string clsid)
@@ -35,21 +34,19 @@ namespace System.Windows.Forms
 
         public void BeginInit()
         {
-            this.initializing = true;
         }
 
+        /// <summary>
+        /// Creates the control here, or when the handle is created if that comes first.
+        /// </summary>
         public void EndInit()
         {
-            this.initializing = false;
             this.CreateOcx();
         }
 
         protected override void OnHandleCreated(EventArgs e)
         {
-            if (!this.initializing)
-            {
-                this.CreateOcx();
-            }
+            this.CreateOcx();
             base.OnHandleCreated(e);
         }
 
