@@ -54,6 +54,18 @@ namespace AxGADGETXLIB1Lib.Tests
         }
 
         [Fact]
+        public void RemovingBeforeAnyAddIsIgnored()
+        {
+            foreach (MethodInfo remove in this.providerType.GetMethods())
+            {
+                if (remove.Name.StartsWith("remove_"))
+                {
+                    remove.Invoke(this.provider, new object[] { null });
+                }
+            }
+        }
+
+        [Fact]
         public void RefArgumentsPassThroughAndDisposeUnadvises()
         {
             this.Call("add_KeyPress", (_DGXPanelEvents_KeyPressEventHandler)((ref short keyAscii) => keyAscii = (short)'z'));

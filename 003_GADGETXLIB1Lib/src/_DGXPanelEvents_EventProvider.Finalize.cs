@@ -6,10 +6,18 @@ namespace GADGETXLIB1Lib
     internal sealed partial class _DGXPanelEvents_EventProvider
     {
         /// <summary>
-        /// Called by Dispose: unadvises every helper still registered and releases the connection
-        /// point. A failure here is swallowed, so disposing never throws.
+        /// The collector runs the cleanup for a provider that was never disposed.
         /// </summary>
-        public void Finalize()
+        ~_DGXPanelEvents_EventProvider()
+        {
+            this.ReleaseSinks();
+        }
+
+        /// <summary>
+        /// Called by Dispose and the finalizer: unadvises every helper still registered and releases
+        /// the connection point. A failure here is swallowed, so disposing never throws.
+        /// </summary>
+        private void ReleaseSinks()
         {
             lock (this)
             {
