@@ -8,13 +8,13 @@ namespace GADGETXLIB1Lib
     /// Instances are created through COM by this Guid. The event source string is a null-separated
     /// list ending in a double null.
     /// </summary>
-    [ComImport, ComSourceInterfaces("GADGETXLIB1Lib._DGXButtonEvents\0\0"), ClassInterface(ClassInterfaceType.None), Guid("09DA2B76-B4E7-4C6A-A3D4-39FDADF71C75"), TypeLibType((short) 38)]
+    [ComImport, ComSourceInterfaces("GADGETXLIB1Lib._DGXButtonEvents\0\0"), ClassInterface(ClassInterfaceType.None), Guid("09DA2B76-B4E7-4C6A-A3D4-39FDADF71C75"), TypeLibType(TypeLibTypeFlags.FCanCreate | TypeLibTypeFlags.FLicensed | TypeLibTypeFlags.FControl)]
     public class GXButtonClass : GADGETXLIB1Lib._DGXButton, GADGETXLIB1Lib.GXButton, GADGETXLIB1Lib._DGXButtonEvents_Event
     {
         /// <summary>
         /// This DispId must stay equal to the one on _DGXButton (0x13).
         /// </summary>
-        [DispId(0x13), TypeLibFunc((short) 0x40), MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
+        [DispId(0x13), TypeLibFunc(TypeLibFuncFlags.FHidden), MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
         public virtual extern void SetToDefaultSize();
         [DispId(-552), MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
         public virtual extern void AboutBox();

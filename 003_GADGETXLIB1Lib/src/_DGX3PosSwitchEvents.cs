@@ -8,7 +8,7 @@ namespace GADGETXLIB1Lib
     /// A dispatch-only event interface. Events arrive by DispId, so each number must match what the
     /// control raises.
     /// </summary>
-    [ComImport, InterfaceType((short) 2), Guid("AAB6DDAB-400D-42FB-BD39-0671C80B57CE"), TypeLibType((short) 0x1000)]
+    [ComImport, InterfaceType(ComInterfaceType.InterfaceIsIDispatch), Guid("AAB6DDAB-400D-42FB-BD39-0671C80B57CE"), TypeLibType(TypeLibTypeFlags.FDispatchable)]
     public interface _DGX3PosSwitchEvents
     {
         [MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall), DispId(-600)]

@@ -7,13 +7,13 @@ namespace GADGETXLIB1Lib
     /// <summary>
     /// A dispatch-only interface, so calls are resolved by DispId rather than by method order.
     /// </summary>
-    [ComImport, Guid("AFB663C0-3B86-48CF-839A-D8536F01D133"), TypeLibType((short) 0x1010), InterfaceType((short) 2)]
+    [ComImport, Guid("AFB663C0-3B86-48CF-839A-D8536F01D133"), TypeLibType(TypeLibTypeFlags.FHidden | TypeLibTypeFlags.FDispatchable), InterfaceType(ComInterfaceType.InterfaceIsIDispatch)]
     public interface _DGXButton
     {
         /// <summary>
         /// This DispId must stay equal to the one on GXButtonClass (0x13).
         /// </summary>
-        [DispId(0x13), TypeLibFunc((short) 0x40), MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
+        [DispId(0x13), TypeLibFunc(TypeLibFuncFlags.FHidden), MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
         void SetToDefaultSize();
         [MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall), DispId(-552)]
         void AboutBox();

@@ -9,7 +9,7 @@ namespace GADGETXLIB1Lib
     /// the members. The Guid must stay equal to the control's event interface, or the event sink
     /// will not connect.
     /// </summary>
-    [ComImport, TypeLibType((short) 4096), Guid("5DA84A93-EE49-4F5D-AC93-4A3BC8C9FCB0"), InterfaceType((short) 2)]
+    [ComImport, TypeLibType(TypeLibTypeFlags.FDispatchable), Guid("5DA84A93-EE49-4F5D-AC93-4A3BC8C9FCB0"), InterfaceType(ComInterfaceType.InterfaceIsIDispatch)]
     public interface _DGXButtonEvents
     {
         /// <summary>

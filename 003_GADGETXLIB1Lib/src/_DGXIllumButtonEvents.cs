@@ -8,7 +8,7 @@ namespace GADGETXLIB1Lib
     /// Event interface for the illuminated button. It has no DblClick member, unlike the plain
     /// button.
     /// </summary>
-    [InterfaceType((short) 2), Guid("72B753A5-DF2F-4EFA-8713-D675CF150A8F"), ComImport, TypeLibType((short) 4096)]
+    [InterfaceType(ComInterfaceType.InterfaceIsIDispatch), Guid("72B753A5-DF2F-4EFA-8713-D675CF150A8F"), ComImport, TypeLibType(TypeLibTypeFlags.FDispatchable)]
     public interface _DGXIllumButtonEvents
     {
         [MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall), DispId(-600)]

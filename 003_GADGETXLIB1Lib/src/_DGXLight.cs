@@ -7,13 +7,13 @@ namespace GADGETXLIB1Lib
     /// <summary>
     /// Dispatch interface for the light. The Guid must match the control's type library.
     /// </summary>
-    [ComImport, Guid("218650A5-55DA-4AEA-95C1-F5BDC23DF5A5"), TypeLibType((short) 4112), InterfaceType((short) 2)]
+    [ComImport, Guid("218650A5-55DA-4AEA-95C1-F5BDC23DF5A5"), TypeLibType(TypeLibTypeFlags.FHidden | TypeLibTypeFlags.FDispatchable), InterfaceType(ComInterfaceType.InterfaceIsIDispatch)]
     public interface _DGXLight
     {
         /// <summary>
         /// The light uses DispId 0x16 here, where the illuminated button uses 0x17.
         /// </summary>
-        [MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall), DispId(0x16), TypeLibFunc((short) 0x40)]
+        [MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall), DispId(0x16), TypeLibFunc(TypeLibFuncFlags.FHidden)]
         void SetToDefaultSize();
         [MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall), DispId(-552)]
         void AboutBox();

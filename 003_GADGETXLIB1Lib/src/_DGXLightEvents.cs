@@ -8,7 +8,7 @@ namespace GADGETXLIB1Lib
     /// Event interface for the light. It has stock key and mouse events only, with no DblClick or
     /// OnChange.
     /// </summary>
-    [TypeLibType((short) 4096), ComImport, InterfaceType((short) 2), Guid("FD7A12A4-CDD7-4B81-BB49-E82EF2E5421A")]
+    [TypeLibType(TypeLibTypeFlags.FDispatchable), ComImport, InterfaceType(ComInterfaceType.InterfaceIsIDispatch), Guid("FD7A12A4-CDD7-4B81-BB49-E82EF2E5421A")]
     public interface _DGXLightEvents
     {
         [MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall), DispId(-600)]

@@ -7,7 +7,7 @@ namespace GADGETXLIB1Lib
     /// <summary>
     /// Event interface for the panel. It has stock events, including DblClick, and no OnChange.
     /// </summary>
-    [ComImport, InterfaceType((short) 2), Guid("B6D1B25F-8439-49B0-940F-06584AFA47E8"), TypeLibType((short) 4096)]
+    [ComImport, InterfaceType(ComInterfaceType.InterfaceIsIDispatch), Guid("B6D1B25F-8439-49B0-940F-06584AFA47E8"), TypeLibType(TypeLibTypeFlags.FDispatchable)]
     public interface _DGXPanelEvents
     {
         [MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall), DispId(-600)]

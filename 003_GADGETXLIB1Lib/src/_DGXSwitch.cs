@@ -8,13 +8,13 @@ namespace GADGETXLIB1Lib
     /// Dispatch interface for the switch. No events interface for the switch appears among these
     /// files.
     /// </summary>
-    [TypeLibType((short) 4112), InterfaceType((short) 2), ComImport, Guid("0917CDE2-8712-4D12-B1ED-6341D71475F6")]
+    [TypeLibType(TypeLibTypeFlags.FHidden | TypeLibTypeFlags.FDispatchable), InterfaceType(ComInterfaceType.InterfaceIsIDispatch), ComImport, Guid("0917CDE2-8712-4D12-B1ED-6341D71475F6")]
     public interface _DGXSwitch
     {
         /// <summary>
         /// The switch uses DispId 0x13 for SetToDefaultSize.
         /// </summary>
-        [MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall), DispId(0x13), TypeLibFunc((short) 0x40)]
+        [MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall), DispId(0x13), TypeLibFunc(TypeLibFuncFlags.FHidden)]
         void SetToDefaultSize();
         [MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall), DispId(-552)]
         void AboutBox();
