@@ -12,9 +12,9 @@ namespace GADGETXLIB1Lib
     public class GXButtonClass : GADGETXLIB1Lib._DGXButton, GADGETXLIB1Lib.GXButton, GADGETXLIB1Lib._DGXButtonEvents_Event
     {
         /// <summary>
-        /// This DispId must stay equal to the one on _DGXButton (0x13).
+        /// This DispId must stay equal to the one on _DGXButton (19).
         /// </summary>
-        [DispId(0x13), TypeLibFunc(TypeLibFuncFlags.FHidden), MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
+        [DispId(19), TypeLibFunc(TypeLibFuncFlags.FHidden), MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
         public virtual extern void SetToDefaultSize();
         [DispId(-552), MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
         public virtual extern void AboutBox();

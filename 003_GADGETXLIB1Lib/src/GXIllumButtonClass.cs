@@ -15,7 +15,7 @@ namespace GADGETXLIB1Lib
         /// Each control class has its own DispId for SetToDefaultSize, so this one cannot be copied
         /// from the other classes.
         /// </summary>
-        [MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall), DispId(0x17), TypeLibFunc(TypeLibFuncFlags.FHidden)]
+        [MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall), DispId(23), TypeLibFunc(TypeLibFuncFlags.FHidden)]
         public virtual extern void SetToDefaultSize();
         [MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall), DispId(-552)]
         public virtual extern void AboutBox();

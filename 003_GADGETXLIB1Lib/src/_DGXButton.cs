@@ -11,9 +11,9 @@ namespace GADGETXLIB1Lib
     public interface _DGXButton
     {
         /// <summary>
-        /// This DispId must stay equal to the one on GXButtonClass (0x13).
+        /// This DispId must stay equal to the one on GXButtonClass (19).
         /// </summary>
-        [DispId(0x13), TypeLibFunc(TypeLibFuncFlags.FHidden), MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
+        [DispId(19), TypeLibFunc(TypeLibFuncFlags.FHidden), MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
         void SetToDefaultSize();
         [MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall), DispId(-552)]
         void AboutBox();

@@ -12,10 +12,10 @@ namespace GADGETXLIB1Lib
     public interface _DGXIllumButton
     {
         /// <summary>
-        /// DispId 0x17 is specific to this control, and the switch, light and panel each use a
+        /// DispId 23 is specific to this control, and the switch, light and panel each use a
         /// different id for the same method, so the ids cannot be copied between interfaces.
         /// </summary>
-        [MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall), DispId(0x17), TypeLibFunc(TypeLibFuncFlags.FHidden)]
+        [MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall), DispId(23), TypeLibFunc(TypeLibFuncFlags.FHidden)]
         void SetToDefaultSize();
         /// <summary>
         /// DispId -552 is the standard OLE id for AboutBox, and it is shared by every control here.

@@ -11,9 +11,9 @@ namespace GADGETXLIB1Lib
     public interface _DGXLight
     {
         /// <summary>
-        /// The light uses DispId 0x16 here, where the illuminated button uses 0x17.
+        /// The light uses DispId 22 here, where the illuminated button uses 23.
         /// </summary>
-        [MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall), DispId(0x16), TypeLibFunc(TypeLibFuncFlags.FHidden)]
+        [MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall), DispId(22), TypeLibFunc(TypeLibFuncFlags.FHidden)]
         void SetToDefaultSize();
         [MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall), DispId(-552)]
         void AboutBox();

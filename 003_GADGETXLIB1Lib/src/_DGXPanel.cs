@@ -11,8 +11,7 @@ namespace GADGETXLIB1Lib
     public interface _DGXPanel
     {
         /// <summary>
-        /// The panel uses DispId 14 in decimal, which differs from the hex ids used by the other
-        /// controls.
+        /// The panel uses DispId 14, which differs from the ids used by the other controls.
         /// </summary>
         [MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall), DispId(14), TypeLibFunc(TypeLibFuncFlags.FHidden)]
         void SetToDefaultSize();

@@ -12,9 +12,9 @@ namespace GADGETXLIB1Lib
     public interface _DGXSwitch
     {
         /// <summary>
-        /// The switch uses DispId 0x13 for SetToDefaultSize.
+        /// The switch uses DispId 19 for SetToDefaultSize.
         /// </summary>
-        [MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall), DispId(0x13), TypeLibFunc(TypeLibFuncFlags.FHidden)]
+        [MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall), DispId(19), TypeLibFunc(TypeLibFuncFlags.FHidden)]
         void SetToDefaultSize();
         [MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall), DispId(-552)]
         void AboutBox();
