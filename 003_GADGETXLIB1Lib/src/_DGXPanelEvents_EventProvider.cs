@@ -42,12 +42,10 @@ namespace GADGETXLIB1Lib
         /// </summary>
         private void Init()
         {
-            UCOMIConnectionPoint connectionPoint = null;
             // Identifies the outgoing interface whose connection point is requested. The bytes
             // must stay exactly as given.
             Guid eventsGuid = new Guid(new byte[] {0x5f, 0xb2, 0xd1, 0xb6, 0x39, 0x84, 0xb0, 0x49, 0x94, 0x0f, 0x06, 0x58, 0x4a, 0xfa, 0x47, 0xe8});
-            this.m_ConnectionPointContainer.FindConnectionPoint(ref eventsGuid, out connectionPoint);
-            this.m_ConnectionPoint = connectionPoint;
+            this.m_ConnectionPointContainer.FindConnectionPoint(ref eventsGuid, out this.m_ConnectionPoint);
             this.m_aEventSinkHelpers = new ArrayList();
         }
 
@@ -66,12 +64,9 @@ namespace GADGETXLIB1Lib
                     this.Init();
                 }
                 _DGXPanelEvents_SinkHelper sinkHelper = new _DGXPanelEvents_SinkHelper();
-                int cookie = 0;
                 // Advise runs before the helper joins the list, so a failing Advise leaves the
-                // list unchanged.
-                this.m_ConnectionPoint.Advise(sinkHelper, out cookie);
-                // This cookie is what the matching remove later passes to Unadvise.
-                sinkHelper.m_dwCookie = cookie;
+                // list unchanged. Its cookie is what the matching remove later passes to Unadvise.
+                this.m_ConnectionPoint.Advise(sinkHelper, out sinkHelper.m_dwCookie);
                 sinkHelper.m_MouseUpDelegate = handler;
                 this.m_aEventSinkHelpers.Add(sinkHelper);
             }
@@ -97,7 +92,7 @@ namespace GADGETXLIB1Lib
                         // Helpers registered for other events have a null MouseUp delegate and are
                         // skipped. object.Equals compares delegates by target and method, so an
                         // equal but separately created delegate still matches.
-                        if ((sinkHelper.m_MouseUpDelegate != null) && (object.Equals(sinkHelper.m_MouseUpDelegate, handler) != false))
+                        if (sinkHelper.m_MouseUpDelegate != null && object.Equals(sinkHelper.m_MouseUpDelegate, handler))
                         {
                             // The helper leaves the list before Unadvise, so it is gone from the
                             // list even if Unadvise throws.
@@ -110,7 +105,6 @@ namespace GADGETXLIB1Lib
                                 Marshal.ReleaseComObject(this.m_ConnectionPoint);
                                 this.m_ConnectionPoint = null;
                                 this.m_aEventSinkHelpers = null;
-                                return;
                             }
                             return;
                         }
@@ -133,9 +127,7 @@ namespace GADGETXLIB1Lib
                     this.Init();
                 }
                 _DGXPanelEvents_SinkHelper sinkHelper = new _DGXPanelEvents_SinkHelper();
-                int cookie = 0;
-                this.m_ConnectionPoint.Advise(sinkHelper, out cookie);
-                sinkHelper.m_dwCookie = cookie;
+                this.m_ConnectionPoint.Advise(sinkHelper, out sinkHelper.m_dwCookie);
                 sinkHelper.m_MouseMoveDelegate = handler;
                 this.m_aEventSinkHelpers.Add(sinkHelper);
             }
@@ -155,7 +147,7 @@ namespace GADGETXLIB1Lib
                     do
                     {
                         _DGXPanelEvents_SinkHelper sinkHelper = (_DGXPanelEvents_SinkHelper)this.m_aEventSinkHelpers[index];
-                        if ((sinkHelper.m_MouseMoveDelegate != null) && (object.Equals(sinkHelper.m_MouseMoveDelegate, handler) != false))
+                        if (sinkHelper.m_MouseMoveDelegate != null && object.Equals(sinkHelper.m_MouseMoveDelegate, handler))
                         {
                             this.m_aEventSinkHelpers.RemoveAt(index);
                             this.m_ConnectionPoint.Unadvise(sinkHelper.m_dwCookie);
@@ -164,7 +156,6 @@ namespace GADGETXLIB1Lib
                                 Marshal.ReleaseComObject(this.m_ConnectionPoint);
                                 this.m_ConnectionPoint = null;
                                 this.m_aEventSinkHelpers = null;
-                                return;
                             }
                             return;
                         }
@@ -187,9 +178,7 @@ namespace GADGETXLIB1Lib
                     this.Init();
                 }
                 _DGXPanelEvents_SinkHelper sinkHelper = new _DGXPanelEvents_SinkHelper();
-                int cookie = 0;
-                this.m_ConnectionPoint.Advise(sinkHelper, out cookie);
-                sinkHelper.m_dwCookie = cookie;
+                this.m_ConnectionPoint.Advise(sinkHelper, out sinkHelper.m_dwCookie);
                 sinkHelper.m_MouseDownDelegate = handler;
                 this.m_aEventSinkHelpers.Add(sinkHelper);
             }
@@ -209,7 +198,7 @@ namespace GADGETXLIB1Lib
                     do
                     {
                         _DGXPanelEvents_SinkHelper sinkHelper = (_DGXPanelEvents_SinkHelper)this.m_aEventSinkHelpers[index];
-                        if ((sinkHelper.m_MouseDownDelegate != null) && (object.Equals(sinkHelper.m_MouseDownDelegate, handler) != false))
+                        if (sinkHelper.m_MouseDownDelegate != null && object.Equals(sinkHelper.m_MouseDownDelegate, handler))
                         {
                             this.m_aEventSinkHelpers.RemoveAt(index);
                             this.m_ConnectionPoint.Unadvise(sinkHelper.m_dwCookie);
@@ -218,7 +207,6 @@ namespace GADGETXLIB1Lib
                                 Marshal.ReleaseComObject(this.m_ConnectionPoint);
                                 this.m_ConnectionPoint = null;
                                 this.m_aEventSinkHelpers = null;
-                                return;
                             }
                             return;
                         }
@@ -241,9 +229,7 @@ namespace GADGETXLIB1Lib
                     this.Init();
                 }
                 _DGXPanelEvents_SinkHelper sinkHelper = new _DGXPanelEvents_SinkHelper();
-                int cookie = 0;
-                this.m_ConnectionPoint.Advise(sinkHelper, out cookie);
-                sinkHelper.m_dwCookie = cookie;
+                this.m_ConnectionPoint.Advise(sinkHelper, out sinkHelper.m_dwCookie);
                 sinkHelper.m_KeyUpDelegate = handler;
                 this.m_aEventSinkHelpers.Add(sinkHelper);
             }
@@ -263,7 +249,7 @@ namespace GADGETXLIB1Lib
                     do
                     {
                         _DGXPanelEvents_SinkHelper sinkHelper = (_DGXPanelEvents_SinkHelper)this.m_aEventSinkHelpers[index];
-                        if ((sinkHelper.m_KeyUpDelegate != null) && (object.Equals(sinkHelper.m_KeyUpDelegate, handler) != false))
+                        if (sinkHelper.m_KeyUpDelegate != null && object.Equals(sinkHelper.m_KeyUpDelegate, handler))
                         {
                             this.m_aEventSinkHelpers.RemoveAt(index);
                             this.m_ConnectionPoint.Unadvise(sinkHelper.m_dwCookie);
@@ -272,7 +258,6 @@ namespace GADGETXLIB1Lib
                                 Marshal.ReleaseComObject(this.m_ConnectionPoint);
                                 this.m_ConnectionPoint = null;
                                 this.m_aEventSinkHelpers = null;
-                                return;
                             }
                             return;
                         }
@@ -295,9 +280,7 @@ namespace GADGETXLIB1Lib
                     this.Init();
                 }
                 _DGXPanelEvents_SinkHelper sinkHelper = new _DGXPanelEvents_SinkHelper();
-                int cookie = 0;
-                this.m_ConnectionPoint.Advise(sinkHelper, out cookie);
-                sinkHelper.m_dwCookie = cookie;
+                this.m_ConnectionPoint.Advise(sinkHelper, out sinkHelper.m_dwCookie);
                 sinkHelper.m_KeyPressDelegate = handler;
                 this.m_aEventSinkHelpers.Add(sinkHelper);
             }
@@ -317,7 +300,7 @@ namespace GADGETXLIB1Lib
                     do
                     {
                         _DGXPanelEvents_SinkHelper sinkHelper = (_DGXPanelEvents_SinkHelper)this.m_aEventSinkHelpers[index];
-                        if ((sinkHelper.m_KeyPressDelegate != null) && (object.Equals(sinkHelper.m_KeyPressDelegate, handler) != false))
+                        if (sinkHelper.m_KeyPressDelegate != null && object.Equals(sinkHelper.m_KeyPressDelegate, handler))
                         {
                             this.m_aEventSinkHelpers.RemoveAt(index);
                             this.m_ConnectionPoint.Unadvise(sinkHelper.m_dwCookie);
@@ -326,7 +309,6 @@ namespace GADGETXLIB1Lib
                                 Marshal.ReleaseComObject(this.m_ConnectionPoint);
                                 this.m_ConnectionPoint = null;
                                 this.m_aEventSinkHelpers = null;
-                                return;
                             }
                             return;
                         }
@@ -349,9 +331,7 @@ namespace GADGETXLIB1Lib
                     this.Init();
                 }
                 _DGXPanelEvents_SinkHelper sinkHelper = new _DGXPanelEvents_SinkHelper();
-                int cookie = 0;
-                this.m_ConnectionPoint.Advise(sinkHelper, out cookie);
-                sinkHelper.m_dwCookie = cookie;
+                this.m_ConnectionPoint.Advise(sinkHelper, out sinkHelper.m_dwCookie);
                 sinkHelper.m_KeyDownDelegate = handler;
                 this.m_aEventSinkHelpers.Add(sinkHelper);
             }
@@ -371,7 +351,7 @@ namespace GADGETXLIB1Lib
                     do
                     {
                         _DGXPanelEvents_SinkHelper sinkHelper = (_DGXPanelEvents_SinkHelper)this.m_aEventSinkHelpers[index];
-                        if ((sinkHelper.m_KeyDownDelegate != null) && (object.Equals(sinkHelper.m_KeyDownDelegate, handler) != false))
+                        if (sinkHelper.m_KeyDownDelegate != null && object.Equals(sinkHelper.m_KeyDownDelegate, handler))
                         {
                             this.m_aEventSinkHelpers.RemoveAt(index);
                             this.m_ConnectionPoint.Unadvise(sinkHelper.m_dwCookie);
@@ -380,7 +360,6 @@ namespace GADGETXLIB1Lib
                                 Marshal.ReleaseComObject(this.m_ConnectionPoint);
                                 this.m_ConnectionPoint = null;
                                 this.m_aEventSinkHelpers = null;
-                                return;
                             }
                             return;
                         }
@@ -403,9 +382,7 @@ namespace GADGETXLIB1Lib
                     this.Init();
                 }
                 _DGXPanelEvents_SinkHelper sinkHelper = new _DGXPanelEvents_SinkHelper();
-                int cookie = 0;
-                this.m_ConnectionPoint.Advise(sinkHelper, out cookie);
-                sinkHelper.m_dwCookie = cookie;
+                this.m_ConnectionPoint.Advise(sinkHelper, out sinkHelper.m_dwCookie);
                 sinkHelper.m_DblClickDelegate = handler;
                 this.m_aEventSinkHelpers.Add(sinkHelper);
             }
@@ -425,7 +402,7 @@ namespace GADGETXLIB1Lib
                     do
                     {
                         _DGXPanelEvents_SinkHelper sinkHelper = (_DGXPanelEvents_SinkHelper)this.m_aEventSinkHelpers[index];
-                        if ((sinkHelper.m_DblClickDelegate != null) && (object.Equals(sinkHelper.m_DblClickDelegate, handler) != false))
+                        if (sinkHelper.m_DblClickDelegate != null && object.Equals(sinkHelper.m_DblClickDelegate, handler))
                         {
                             this.m_aEventSinkHelpers.RemoveAt(index);
                             this.m_ConnectionPoint.Unadvise(sinkHelper.m_dwCookie);
@@ -434,7 +411,6 @@ namespace GADGETXLIB1Lib
                                 Marshal.ReleaseComObject(this.m_ConnectionPoint);
                                 this.m_ConnectionPoint = null;
                                 this.m_aEventSinkHelpers = null;
-                                return;
                             }
                             return;
                         }
@@ -457,9 +433,7 @@ namespace GADGETXLIB1Lib
                     this.Init();
                 }
                 _DGXPanelEvents_SinkHelper sinkHelper = new _DGXPanelEvents_SinkHelper();
-                int cookie = 0;
-                this.m_ConnectionPoint.Advise(sinkHelper, out cookie);
-                sinkHelper.m_dwCookie = cookie;
+                this.m_ConnectionPoint.Advise(sinkHelper, out sinkHelper.m_dwCookie);
                 sinkHelper.m_ClickDelegate = handler;
                 this.m_aEventSinkHelpers.Add(sinkHelper);
             }
@@ -479,7 +453,7 @@ namespace GADGETXLIB1Lib
                     do
                     {
                         _DGXPanelEvents_SinkHelper sinkHelper = (_DGXPanelEvents_SinkHelper)this.m_aEventSinkHelpers[index];
-                        if ((sinkHelper.m_ClickDelegate != null) && (object.Equals(sinkHelper.m_ClickDelegate, handler) != false))
+                        if (sinkHelper.m_ClickDelegate != null && object.Equals(sinkHelper.m_ClickDelegate, handler))
                         {
                             this.m_aEventSinkHelpers.RemoveAt(index);
                             this.m_ConnectionPoint.Unadvise(sinkHelper.m_dwCookie);
@@ -488,7 +462,6 @@ namespace GADGETXLIB1Lib
                                 Marshal.ReleaseComObject(this.m_ConnectionPoint);
                                 this.m_ConnectionPoint = null;
                                 this.m_aEventSinkHelpers = null;
-                                return;
                             }
                             return;
                         }
