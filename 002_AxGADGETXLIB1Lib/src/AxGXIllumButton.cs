@@ -90,7 +90,7 @@ public class AxGXIllumButton : System.Windows.Forms.AxHost {
             // Converts the control's COM font to a managed Font on every read, so each get returns
             // a new object. Changing the returned Font does not change the control; assign it back
             // through the setter.
-            return ((System.Drawing.Font)(System.Windows.Forms.AxHost.GetFontFromIFont(this.ocx.Font)));
+            return System.Windows.Forms.AxHost.GetFontFromIFont(this.ocx.Font);
         }
         set {
             if ((this.ocx == null)) {
@@ -158,7 +158,7 @@ public class AxGXIllumButton : System.Windows.Forms.AxHost {
             }
             // The control stores colour as an OLE colour number. Each read converts it to a
             // System.Drawing.Color.
-            return ((System.Drawing.Color)(System.Windows.Forms.AxHost.GetColorFromOleColor(this.ocx.TextColor)));
+            return System.Windows.Forms.AxHost.GetColorFromOleColor(this.ocx.TextColor);
         }
         set {
             if ((this.ocx == null)) {

@@ -269,7 +269,7 @@ namespace AxGADGETXLIB1Lib {
                 }
                 // The component exposes its font as an OLE font object; AxHost converts it to a
                 // System.Drawing.Font on each read, so each get returns a new conversion.
-                return ((System.Drawing.Font)(System.Windows.Forms.AxHost.GetFontFromIFont(this.ocx.Font)));
+                return System.Windows.Forms.AxHost.GetFontFromIFont(this.ocx.Font);
             }
             set {
                 if ((this.ocx == null)) {
@@ -291,7 +291,7 @@ namespace AxGADGETXLIB1Lib {
                 }
                 // The component stores colour as an OLE colour number; GetColorFromOleColor turns
                 // it into a System.Drawing.Color on read.
-                return ((System.Drawing.Color)(System.Windows.Forms.AxHost.GetColorFromOleColor(this.ocx.TextColor)));
+                return System.Windows.Forms.AxHost.GetColorFromOleColor(this.ocx.TextColor);
             }
             set {
                 if ((this.ocx == null)) {
