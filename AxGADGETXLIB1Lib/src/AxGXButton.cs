@@ -1,4 +1,5 @@
-namespace AxGADGETXLIB1Lib { [System.ComponentModel.DefaultEventAttribute("OnChange")]
+namespace AxGADGETXLIB1Lib {
+[System.ComponentModel.DefaultEventAttribute("OnChange")]
 [System.Windows.Forms.AxHost.ClsidAttribute("{09da2b76-b4e7-4c6a-a3d4-39fdadf71c75}")]
 [System.ComponentModel.DesignTimeVisibleAttribute(true)]
 public class AxGXButton : System.Windows.Forms.AxHost {

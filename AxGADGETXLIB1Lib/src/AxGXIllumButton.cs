@@ -1,4 +1,5 @@
-namespace AxGADGETXLIB1Lib { [System.ComponentModel.DefaultEventAttribute("OnChange")]
+namespace AxGADGETXLIB1Lib {
+[System.ComponentModel.DefaultEventAttribute("OnChange")]
 [System.Windows.Forms.AxHost.ClsidAttribute("{b11b854e-4196-4212-a624-3b75a91eef30}")]
 [System.ComponentModel.DesignTimeVisibleAttribute(true)]
 public class AxGXIllumButton : System.Windows.Forms.AxHost {
